@@ -6,7 +6,7 @@ Imports System.Object
 ''' it, testing it for rows, or binding its result to a control.
 ''' </summary>
 Public Class clsAliPost
-   Public Function LocalOleDbConnection() As System.Data.OleDb.OleDbConnection
+   Public Overridable Function LocalOleDbConnection() As System.Data.OleDb.OleDbConnection
       ' The database file is looked up next to the executable, and the connection is returned
       ' unopened.
       Dim cn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath + "\alibaba.mdb;Persist Security Info=False")

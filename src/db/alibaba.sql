@@ -1,0 +1,20 @@
+CREATE TABLE tbCompany (
+  CompanyId INTEGER PRIMARY KEY,
+  CompanyName TEXT,
+  CompanyCheck TEXT,
+  CompanyTrust TEXT,
+  CompanyManPattern TEXT,
+  CompanyMainBiz TEXT,
+  CompanyYear DATETIME,
+  CompanyMoney TEXT,
+  CompanyTrustId TEXT,
+  CompanyLinkman TEXT,
+  CompanyTel TEXT,
+  CompanyMob TEXT,
+  CompanyFax TEXT,
+  CompanySex TEXT,
+  CompanyPost TEXT,
+  CompanyProvince TEXT,
+  CompanyCity TEXT,
+  CompanyAdd TEXT
+);
