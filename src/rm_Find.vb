@@ -345,9 +345,10 @@ Public Class rm_Find
     ''' <summary>
     ''' Fires as rows are selected or deselected. It keeps the selected-count label current and
     ''' enables the selection-based export and delete commands only when at least one row is
-    ''' selected.
+    ''' selected. Mono raises no RowStateChanged when the selection changes, so SelectionChanged
+    ''' runs it too.
     ''' </summary>
-    Private Sub DataGridViewCompany_RowStateChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowStateChangedEventArgs) Handles DataGridViewCompany.RowStateChanged
+    Private Sub DataGridViewCompany_RowStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridViewCompany.RowStateChanged, DataGridViewCompany.SelectionChanged
         ToolStripStatusLabel2.Text = DataGridViewCompany.SelectedRows.Count
         If DataGridViewCompany.SelectedRows.Count = 0 Then
             D2ToolStripMenuItem.Enabled = False
