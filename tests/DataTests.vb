@@ -15,9 +15,6 @@ Public Class DataTests
         Return form
     End Function
 
-    Private Function Names(ByVal sql As String, Optional ByVal alibaba As Boolean = False) As String
-        Return String.Join(",", Rows(sql, alibaba).Rows.Cast(Of DataRow).Select(Function(r) String.Join("/", r.ItemArray)))
-    End Function
 
     Private Sub SelectRow(ByVal grid As DataGridView, ByVal column As Integer, ByVal value As String)
         grid.ClearSelection()

@@ -93,7 +93,6 @@ Public Module Runner
     Private Sub Watcher_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Watcher.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not f.Visible Then Continue For
-            If Environment.GetEnvironmentVariable("TRACE_FORMS") IsNot Nothing Then Console.WriteLine("form " & f.GetType().Name & " " & f.Text)
             If f.GetType().Name = "MessageBoxForm" Then
                 Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                 f.DialogResult = Answer
@@ -133,6 +132,10 @@ Public Module Runner
 
     Function Rows(ByVal sql As String, Optional ByVal alibaba As Boolean = False) As DataTable
         Return If(alibaba, New clsAliPost, New mlsAliPost).LocalDataSet(sql, "tb").Tables("tb")
+    End Function
+
+    Function Names(ByVal sql As String, Optional ByVal alibaba As Boolean = False) As String
+        Return String.Join(",", Rows(sql, alibaba).Rows.Cast(Of DataRow).Select(Function(r) String.Join("/", r.ItemArray)))
     End Function
 
     Sub Exec(ByVal sql As String, Optional ByVal alibaba As Boolean = False)

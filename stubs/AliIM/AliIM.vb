@@ -4,7 +4,8 @@
 ' message is written as \n), and exits 0.
 Module AliIM
     Function Main(ByVal args() As String) As Integer
-        Dim log As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "AliIM.log")
+        ' The program starts this as <folder>\AliIM.exe, and off Windows a backslash separates no folder.
+        Dim log As String = Path.Combine(Path.GetDirectoryName(Reflection.Assembly.GetEntryAssembly().Location.Replace("\"c, "/"c)), "AliIM.log")
         For Each command As String In args
             File.AppendAllText(log, Uri.UnescapeDataString(command).Replace(vbCrLf, "\n").Replace(vbLf, "\n") & Environment.NewLine)
         Next
