@@ -47,8 +47,12 @@ Namespace Global.System.Data.OleDb
             Me.Connection = connection
         End Sub
 
-        Private Function Build(ByVal text As String) As SqliteCommand
-            Dim cm As New SqliteCommand(text, Connection.Inner)
+        ''' <summary>
+        ''' The SQLite command for this command's SQL, or for the given Jet SQL, translated, with the
+        ''' parameters.
+        ''' </summary>
+        Friend Function ToSqlite(Optional ByVal text As String = Nothing) As SqliteCommand
+            Dim cm As New SqliteCommand(Translate(If(text, sql)), Connection.Inner)
             For Each v As Object In Parameters.Values
                 cm.Parameters.Add(New SqliteParameter With {.Value = v})
             Next
@@ -58,23 +62,19 @@ Namespace Global.System.Data.OleDb
         Public Function ExecuteNonQuery() As Integer
             ' INSERT INTO t IN 'file' writes into the table t of another database file.
             Dim m As Match = Regex.Match(sql, "^\s*INSERT\s+INTO\s+(\w+)\s*(\([^)]*\))?\s*IN\s+'([^']*)'", RegexOptions.IgnoreCase)
-            If Not m.Success Then Return Build(Translate(sql)).ExecuteNonQuery()
+            If Not m.Success Then Return ToSqlite().ExecuteNonQuery()
             Dim attach As New SqliteCommand("ATTACH DATABASE ? AS [in_file]", Connection.Inner)
             attach.Parameters.Add(New SqliteParameter With {.Value = m.Groups(3).Value.Replace("\", "/")})
             attach.ExecuteNonQuery()
             Try
-                Return Build(Translate("INSERT INTO [in_file]." & m.Groups(1).Value & " " & m.Groups(2).Value & " " & sql.Substring(m.Length))).ExecuteNonQuery()
+                Return ToSqlite("INSERT INTO [in_file]." & m.Groups(1).Value & " " & m.Groups(2).Value & " " & sql.Substring(m.Length)).ExecuteNonQuery()
             Finally
                 Call New SqliteCommand("DETACH DATABASE [in_file]", Connection.Inner).ExecuteNonQuery()
             End Try
         End Function
 
         Public Function ExecuteReader() As OleDbDataReader
-            Return New OleDbDataReader(Build(Translate(sql)).ExecuteReader())
-        End Function
-
-        Friend Function ToSqlite() As SqliteCommand
-            Return Build(Translate(sql))
+            Return New OleDbDataReader(ToSqlite().ExecuteReader())
         End Function
 
         ''' <summary>
