@@ -31,6 +31,9 @@ Public Class rm_Find
         ToolStripComboBoxTrust.SelectedIndex = 0
         ToolStripComboBoxManPattern.SelectedIndex = 0
         ToolStripComboBoxSex.SelectedIndex = 0
+        ' Mono sizes a ToolStripTextBox to its text, so the box keeps its designed size as a
+        ' minimum once the bind clears the placeholder.
+        ToolStripTextBoxWord.TextBox.MinimumSize = ToolStripTextBoxWord.Size
         Call DataGridViewCompanyBind()
     End Sub
 

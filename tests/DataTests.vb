@@ -24,6 +24,7 @@ Public Class DataTests
     Public Sub FindByKeywordAndEachFilter()
         SeedCompanies()
         Check(Find("关键字").DataGridViewCompany.Rows.Count = 3 AndAlso Forms.rm_Find.ToolStripStatusLabel1.Text = "3", "all three listed")
+        Check(Forms.rm_Find.ToolStripTextBoxWord.TextBox.Width > 0 AndAlso Forms.rm_Find.ToolStripTextBoxWord.Width > 0, "the emptied keyword box can still be typed in")
         Check(Find("O'Neil").DataGridViewCompany.Rows(0).Cells(1).Value = "O'Neil Trading" AndAlso Forms.rm_Find.DataGridViewCompany.Rows.Count = 1, "keyword with an apostrophe")
         Check(Find("浙江").DataGridViewCompany.Rows.Count = 2, "keyword in the province")
         Check(Find("", check:=1).DataGridViewCompany.Rows.Count = 2, "已核实")
