@@ -145,13 +145,12 @@ Public Class rm_Find
     End Sub
 
     ''' <summary>
-    ''' Marking the event handled replaces default painting with just background (selection colour
-    ''' included) and content, so cell borders, error icons and focus rectangles are not drawn.
+    ''' Marking the event handled replaces default painting with just background, selection
+    ''' background and content, so cell borders, error icons and focus rectangles are not drawn.
     ''' </summary>
     Private Sub DataGridViewCompany_CellPainting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellPaintingEventArgs) Handles DataGridViewCompany.CellPainting
         e.Handled = True
-        e.PaintBackground(e.CellBounds, True)
-        e.PaintContent(e.CellBounds)
+        e.Paint(e.CellBounds, DataGridViewPaintParts.Background Or DataGridViewPaintParts.SelectionBackground Or DataGridViewPaintParts.ContentForeground)
     End Sub
 
 

@@ -45,13 +45,12 @@ Public Class rm_WwInfo
     End Sub
 
     ''' <summary>
-    ''' Only the background (with selection colour) and the content are drawn, and Handled stops the
-    ''' default painting, so cell borders and grid lines are not drawn.
+    ''' Only the background, the selection background and the content are drawn, and Handled stops
+    ''' the default painting, so cell borders and grid lines are not drawn.
     ''' </summary>
     Private Sub DataGridViewInfo_CellPainting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellPaintingEventArgs) Handles DataGridViewInfo.CellPainting
         e.Handled = True
-        e.PaintBackground(e.CellBounds, True)
-        e.PaintContent(e.CellBounds)
+        e.Paint(e.CellBounds, DataGridViewPaintParts.Background Or DataGridViewPaintParts.SelectionBackground Or DataGridViewPaintParts.ContentForeground)
     End Sub
 
     Private Sub ToolStripButtonAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonAdd.Click

@@ -67,13 +67,12 @@ Public Class rm_WwSet
     End Sub
 
     ''' <summary>
-    ''' Marking the event handled and painting only background (with selection colour) and content
+    ''' Marking the event handled and painting only background, selection background and content
     ''' means cell borders and grid lines are never drawn.
     ''' </summary>
     Private Sub DataGridViewWangwang_CellPainting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellPaintingEventArgs) Handles DataGridViewWangwang.CellPainting
         e.Handled = True
-        e.PaintBackground(e.CellBounds, True)
-        e.PaintContent(e.CellBounds)
+        e.Paint(e.CellBounds, DataGridViewPaintParts.Background Or DataGridViewPaintParts.SelectionBackground Or DataGridViewPaintParts.ContentForeground)
     End Sub
 
     '配置信息新添

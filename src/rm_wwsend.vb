@@ -89,11 +89,10 @@ Public Class rm_wwsend
     End Sub
 
     Private Sub DataGridViewWw_CellPainting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellPaintingEventArgs) Handles DataGridViewWw.CellPainting
-        ' Marking the event handled skips the default painting; only the background and content
-        ' are drawn, so cell borders are not painted.
+        ' Marking the event handled skips the default painting; only the background, selection
+        ' background and content are drawn, so cell borders are not painted.
         e.Handled = True
-        e.PaintBackground(e.CellBounds, True)
-        e.PaintContent(e.CellBounds)
+        e.Paint(e.CellBounds, DataGridViewPaintParts.Background Or DataGridViewPaintParts.SelectionBackground Or DataGridViewPaintParts.ContentForeground)
     End Sub
 
     Public Sub startToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles startToolStripButton.Click
