@@ -7,9 +7,13 @@ Imports System.Data.OleDb
 ''' </summary>
 Public Class rm_Wwsending
     Dim mls As New mlsAliPost
+    ' The settings, read once per account: WwsetId 12 and 13 are the greeting and the signature,
+    ' each with its on/off bit.
+    Dim ws As DataTable
 
     Private Sub rm_Wwsending_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LabelUser.Text = sLogUserName
+        ws = mls.LocalDataSet("SELECT tbWwset.WwsetId, tbWwset.WwsetInt, tbWwset.WwsetStr, tbWwset.WwsetBit FROM tbWwset ORDER BY tbWwset.WwsetId", "tbWwset").Tables("tbWwset")
         TimerSend.Interval = iTimerInterval * 1000
         TimerSend.Enabled = True
     End Sub
@@ -50,8 +54,6 @@ Public Class rm_Wwsending
         End If
         Dim contact As DataRow = contacts.Rows(0)
 
-        ' Rows 12 and 13 of tbWwset: the greeting and the signature, each with its on/off bit.
-        Dim ws As DataTable = mls.LocalDataSet("SELECT tbWwset.WwsetId, tbWwset.WwsetInt, tbWwset.WwsetStr, tbWwset.WwsetBit FROM tbWwset ORDER BY tbWwset.WwsetId", "tbWwset").Tables("tbWwset")
         Dim msg As String = sMess_s
         If ws.Rows(1)(3) Then msg = ws.Rows(1)(2).ToString & contact("CompanyLinkman").ToString & contact("CompanySex").ToString & vbCrLf & msg
         If ws.Rows(2)(3) Then msg = msg & vbCrLf & ws.Rows(2)(2).ToString
