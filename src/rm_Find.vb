@@ -321,9 +321,6 @@ Public Class rm_Find
             If isTryb = True Then
                 OpenFileDialogBackup.Filter = "mdb files (*.mdb)|*.mdb"
                 If OpenFileDialogBackup.ShowDialog = DialogResult.OK Then
-                    ' Existing rows are cleared before copying, so a restored row cannot collide
-                    ' with an old one of the same CompanyId.
-                    als.LocalUpdate("DELETE * FROM tbCompany")
                     Dim OleConn As New OleDbConnection
                     ' The connection opens the chosen backup file itself, so its tbCompany is the
                     ' source. The IN clause writes into tbCompany of alibaba.mdb in the startup
@@ -332,8 +329,18 @@ Public Class rm_Find
                     Dim mSqlAdd As String = "INSERT INTO tbCompany IN '" + Application.StartupPath + "\alibaba.mdb' " + "SELECT tbCompany.*  FROM tbCompany"
                     Dim OleCmd As New OleDbCommand(mSqlAdd, OleConn)
                     OleConn.Open()
-                    OleCmd.ExecuteNonQuery()
-                    OleConn.Close()
+                    ' Existing rows are cleared before copying, so a restored row cannot collide
+                    ' with an old one of the same CompanyId. The clearing and the copy run in one
+                    ' transaction, so a backup file that lacks the table or fails to copy leaves
+                    ' the existing rows in place; closing without the commit rolls both back.
+                    Try
+                        OleCmd.Transaction = OleConn.BeginTransaction()
+                        Call New OleDbCommand("DELETE * FROM tbCompany IN '" + Application.StartupPath + "\alibaba.mdb'", OleConn, OleCmd.Transaction).ExecuteNonQuery()
+                        OleCmd.ExecuteNonQuery()
+                        OleCmd.Transaction.Commit()
+                    Finally
+                        OleConn.Close()
+                    End Try
                     MessageBox.Show("备份文件(" + OpenFileDialogBackup.FileName + ")还原成功", "提示", MessageBoxButtons.OK)
                     ' Rebinds with the current filter so the restored rows appear.
                     Call DataGridViewCompanyBind()

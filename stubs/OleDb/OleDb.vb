@@ -2,8 +2,8 @@
 ' Compiled into the program on non-Windows builds, these System.Data.OleDb classes hand on to
 ' Mono.Data.Sqlite: the .mdb files are SQLite files made from the shipped schema (src/db). Only the
 ' members the program calls are here. The Jet SQL that the forms use and SQLite lacks is
-' translated: DELETE * FROM, SELECT TOP n, INSERT INTO t [(columns)] IN 'file' SELECT, and
-' UPDATE t SET t.column.
+' translated: DELETE * FROM, SELECT TOP n, INSERT INTO t [(columns)] IN 'file' SELECT,
+' DELETE * FROM t IN 'file', and UPDATE t SET t.column.
 Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
 
@@ -11,6 +11,8 @@ Namespace Global.System.Data.OleDb
 
     Public Class OleDbConnection
         Friend Inner As SqliteConnection
+        ' Whether the file of an IN clause is attached as [in_file].
+        Friend Attached As Boolean
 
         Public Sub New()
         End Sub
@@ -26,6 +28,23 @@ Namespace Global.System.Data.OleDb
 
         Public Sub Close()
             Inner.Close()
+            Attached = False
+        End Sub
+
+        Public Function BeginTransaction() As OleDbTransaction
+            Return New OleDbTransaction(Inner.BeginTransaction())
+        End Function
+    End Class
+
+    Public Class OleDbTransaction
+        Private ReadOnly inner As SqliteTransaction
+
+        Friend Sub New(ByVal transaction As SqliteTransaction)
+            inner = transaction
+        End Sub
+
+        Public Sub Commit()
+            inner.Commit()
         End Sub
     End Class
 
@@ -40,11 +59,13 @@ Namespace Global.System.Data.OleDb
     Public Class OleDbCommand
         Private ReadOnly sql As String
         Public Property Connection As OleDbConnection
+        Public Property Transaction As OleDbTransaction
         Public ReadOnly Property Parameters As New OleDbParameterCollection
 
-        Public Sub New(ByVal cmdText As String, ByVal connection As OleDbConnection)
+        Public Sub New(ByVal cmdText As String, ByVal connection As OleDbConnection, Optional ByVal transaction As OleDbTransaction = Nothing)
             sql = cmdText
             Me.Connection = connection
+            Me.Transaction = transaction
         End Sub
 
         ''' <summary>
@@ -60,16 +81,26 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Function ExecuteNonQuery() As Integer
-            ' INSERT INTO t IN 'file' writes into the table t of another database file.
-            Dim m As Match = Regex.Match(sql, "^\s*INSERT\s+INTO\s+(\w+)\s*(\([^)]*\))?\s*IN\s+'([^']*)'", RegexOptions.IgnoreCase)
+            ' INSERT INTO t IN 'file' and DELETE FROM t IN 'file' write into the table t of another
+            ' database file. The tables after FROM are this connection's own (main), as SQLite
+            ' would otherwise find them in the attached file too.
+            Dim m As Match = Regex.Match(sql, "^\s*(INSERT\s+INTO|DELETE\s+(?:\*\s+)?FROM)\s+(\w+)\s*(\([^)]*\))?\s*IN\s+'([^']*)'", RegexOptions.IgnoreCase)
             If Not m.Success Then Return ToSqlite().ExecuteNonQuery()
-            Dim attach As New SqliteCommand("ATTACH DATABASE ? AS [in_file]", Connection.Inner)
-            attach.Parameters.Add(New SqliteParameter With {.Value = m.Groups(3).Value.Replace("\", "/")})
-            attach.ExecuteNonQuery()
+            If Not Connection.Attached Then
+                Dim attach As New SqliteCommand("ATTACH DATABASE ? AS [in_file]", Connection.Inner)
+                attach.Parameters.Add(New SqliteParameter With {.Value = m.Groups(4).Value.Replace("\", "/")})
+                attach.ExecuteNonQuery()
+                Connection.Attached = True
+            End If
             Try
-                Return ToSqlite("INSERT INTO [in_file]." & m.Groups(1).Value & " " & m.Groups(2).Value & " " & sql.Substring(m.Length)).ExecuteNonQuery()
+                Return ToSqlite(m.Groups(1).Value & " [in_file]." & m.Groups(2).Value & " " & m.Groups(3).Value & " " & Regex.Replace(sql.Substring(m.Length), "\bFROM\s+(\w+)", "FROM main.$1", RegexOptions.IgnoreCase)).ExecuteNonQuery()
             Finally
-                Call New SqliteCommand("DETACH DATABASE [in_file]", Connection.Inner).ExecuteNonQuery()
+                ' SQLite detaches no file that a pending transaction has written, so inside a
+                ' transaction the file stays attached until the connection closes.
+                If Transaction Is Nothing Then
+                    Call New SqliteCommand("DETACH DATABASE [in_file]", Connection.Inner).ExecuteNonQuery()
+                    Connection.Attached = False
+                End If
             End Try
         End Function
 
