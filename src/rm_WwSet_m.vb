@@ -47,6 +47,8 @@ Public Class rm_WwSet_m
             If Me.TextBoxWwText.Text.Contains("*") Then
                 Dim fmt As String = ""
                 Dim n1 As Integer
+                Dim n2 As Integer
+                Dim n3 As Integer
                 Dim n4 As Integer
                 ' fmt gets one zero per character of the start text, so the start sets the pad
                 ' width. For example, name "shop*" with start "001" and end "012" gives fmt "000"
@@ -55,8 +57,12 @@ Public Class rm_WwSet_m
                     fmt = fmt & "0"
                 Next
                 ' The range is inclusive; if the end is below the start, nothing is inserted.
-                ' Empty or non-numeric range text makes CInt throw.
-                For n4 = CInt(Me.TextBoxNubs.Text) To CInt(Me.TextBoxNube.Text)
+                ' Empty or non-numeric range text saves nothing and leaves the form open.
+                If Not Integer.TryParse(Me.TextBoxNubs.Text, n2) Or Not Integer.TryParse(Me.TextBoxNube.Text, n3) Then
+                    MessageBox.Show("批量生成的起止编号必须是数字", "提示", MessageBoxButtons.OK)
+                    Exit Sub
+                End If
+                For n4 = n2 To n3
                     ' Every "*" is replaced before quotes are doubled. GetWwId runs once per row,
                     ' so each insert sees the previous one's id.
                     mls.LocalUpdate("INSERT INTO tbWangwang (WwId, WwText, WwInfo, WwhInfo, WwIs, WwhIs, WwhIs_d, WwInfoId) VALUES ( " & GetWwId() & ",'" & Replace(Replace(Me.TextBoxWwText.Text, "*", Format(n4, fmt)), "'", "''") & "'," & Me.NumericUpDownWwInfo.Value & "," & Me.NumericUpDownWwhInfo.Value & "," & Me.CheckBoxWwIs.Checked & "," & Me.CheckBoxWwhIs.Checked & "," & Me.CheckBoxWwhIs_d.Checked & "," & Val(Me.TextBoxWwInfoId.Text) & ")")
