@@ -3,11 +3,13 @@ Public Class rm_WwInfo
 
     ''' <summary>
     ''' The Select button starts enabled only when isSelect is set, so the dialog works both as a
-    ''' plain manager and as a picker.
+    ''' plain manager and as a picker. An empty table raises no SelectionChanged, so the buttons
+    ''' are set from the selection once after the bind.
     ''' </summary>
     Private Sub rm_WwInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.ToolStripButtonSelect.Enabled = isSelect
         Me.DataGridViewInfoBind()
+        DataGridViewInfo_SelectionChanged(sender, e)
     End Sub
 
     ''' <summary>

@@ -13,6 +13,8 @@ Public Class rm_WwSet
     '窗体载入加载数据集
     Private Sub rm_WwSet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call DataGridViewWangwangBind()
+        ' An empty table raises no SelectionChanged, so the buttons are set from the selection once.
+        Call DataGridViewInfo_SelectionChanged(sender, e)
     End Sub
 
     '填充DataGridViewWangwang 

@@ -106,6 +106,7 @@ Public Class DataTests
     Public Sub AccountsAddBatchEditDelete()
         Dim form As rm_WwSet = Forms.rm_WwSet
         form.Show()
+        Check(Not form.ToolStripButtonEdit.Enabled, "nothing to edit in the empty table")
         OnForm("rm_WwSet_m", Sub(f As rm_WwSet_m)
                                  f.TextBoxWwText.Text = "a'1"
                                  f.NumericUpDownWwInfo.Value = 100
@@ -114,6 +115,8 @@ Public Class DataTests
         form.ToolStripButtonAdd.PerformClick()
         OnForm("rm_WwSet_m", Sub(f As rm_WwSet_m)
                                  f.TextBoxWwText.Text = "shop*"
+                                 f.ButtonAccept.PerformClick()
+                                 Check(Messages.Last() = "批量生成的起止编号必须是数字" AndAlso f.Visible, "an empty range is refused and the form stays")
                                  f.TextBoxNubs.Text = "001"
                                  f.TextBoxNube.Text = "012"
                                  f.NumericUpDownWwInfo.Value = 10
@@ -156,7 +159,7 @@ Public Class DataTests
         isSelect = False
         Dim form As rm_WwInfo = Forms.rm_WwInfo
         form.Show()
-        Check(Not form.ToolStripButtonSelect.Enabled, "no picking from the menu")
+        Check(Not form.ToolStripButtonSelect.Enabled AndAlso Not form.ToolStripButtonEdit.Enabled, "no picking from the menu, nothing to edit in the empty table")
         For Each text As String In {"it's one", "two"}
             OnForm("rm_WwInfo_m", Sub(f As rm_WwInfo_m)
                                       f.TextBoxWwInfoIs.Text = text
