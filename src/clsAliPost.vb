@@ -17,8 +17,11 @@ Public Class clsAliPost
       Dim cn As OleDbConnection = LocalOleDbConnection()
       Dim cm As New OleDbCommand(MySql, cn)
       cn.Open()
-      cm.ExecuteNonQuery()
-      cn.Close()
+      Try
+         cm.ExecuteNonQuery()
+      Finally
+         cn.Close()
+      End Try
    End Sub
 
    Public Function LocalDataSet(ByVal MySql As String, ByVal Tb As String) As DataSet
@@ -56,10 +59,13 @@ Public Class clsAliPost
       Dim cm As OleDbCommand
       cm = New OleDbCommand(vstr, LocalOleDbConnection())
       cm.Connection.Open()
-      dr = cm.ExecuteReader()
-      ' This returns True when the query yields at least one row; no column values are read.
-      IsHave = dr.Read()
-      cm.Connection.Close()
+      Try
+         dr = cm.ExecuteReader()
+         ' This returns True when the query yields at least one row; no column values are read.
+         IsHave = dr.Read()
+      Finally
+         cm.Connection.Close()
+      End Try
    End Function
 
    Public Sub ComboBoxBind(ByVal MySql As String, ByVal DropDownListName As ComboBox)

@@ -36,8 +36,11 @@ Public Class rm_Wwsending
     Private Sub Execute(ByVal sql As String, ByVal ParamArray values() As Object)
         Dim cm As OleDbCommand = Command(sql, values)
         cm.Connection.Open()
-        cm.ExecuteNonQuery()
-        cm.Connection.Close()
+        Try
+            cm.ExecuteNonQuery()
+        Finally
+            cm.Connection.Close()
+        End Try
     End Sub
 
     Private Sub TimerSend_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerSend.Tick

@@ -205,8 +205,9 @@ Public Class rm_wwsend
 
     Private Sub TimerWwAuto_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerWwAuto.Tick
         ' Only the hour and minute are compared. With the 60-second interval, the check falls
-        ' inside the scheduled minute about once a day.
-        If Format(dtWwAuto, "HH:mm") = Format(Date.Now, "HH:mm") Then
+        ' inside the scheduled minute about once a day; a run already sending (start disabled)
+        ' goes on.
+        If Format(dtWwAuto, "HH:mm") = Format(Date.Now, "HH:mm") And startToolStripButton.Enabled Then
             startToolStripButton_Click(sender, e)
         End If
     End Sub
