@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 2-9 and 12-18: the screens over alibaba.mdb and data.mdb, as the user drives them.
+''' The screens over alibaba.mdb and data.mdb, as the user drives them.
 ''' </summary>
 Public Class DataTests
     Private Function Find(ByVal word As String, Optional ByVal check As Integer = 0, Optional ByVal trust As Integer = 0, Optional ByVal pattern As Integer = 0, Optional ByVal sex As Integer = 0) As rm_Find

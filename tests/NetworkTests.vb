@@ -1,6 +1,6 @@
 Imports System.Threading
 ''' <summary>
-''' Job 20: com.www.Network against the service stand-in, started here on the URL of the setting.
+''' com.www.Network against the service stand-in, started here on the URL of the setting.
 ''' </summary>
 Public Class NetworkTests
     Public Sub NetHaveNetBuyAndNetHaveAsync()

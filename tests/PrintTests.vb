@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 10 and 11: the print of rm_Find's current set and the cached report.
+''' The print of rm_Find's current set and the cached report.
 ''' </summary>
 Public Class PrintTests
     Public Sub PrintShowsTheCurrentSet()

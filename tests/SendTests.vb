@@ -1,5 +1,5 @@
 ''' <summary>
-''' Job 16: the sending run, from rm_wwsend's start button through rm_Wwlogin and rm_Wwsending to
+''' The sending run, from rm_wwsend's start button through rm_Wwlogin and rm_Wwsending to
 ''' the chat client stand-in, which records each command in AliIM.log.
 ''' </summary>
 Public Class SendTests
