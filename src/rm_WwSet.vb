@@ -14,7 +14,7 @@ Public Class rm_WwSet
     Private Sub rm_WwSet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call DataGridViewWangwangBind()
         ' An empty table raises no SelectionChanged, so the buttons are set from the selection once.
-        Call DataGridViewInfo_SelectionChanged(sender, e)
+        Call DataGridViewWangwang_SelectionChanged(sender, e)
     End Sub
 
     '填充DataGridViewWangwang 
@@ -133,7 +133,7 @@ Public Class rm_WwSet
     End Sub
 
     '选中的行判断
-    Private Sub DataGridViewInfo_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridViewWangwang.SelectionChanged
+    Private Sub DataGridViewWangwang_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridViewWangwang.SelectionChanged
         ' Delete accepts any number of selected rows. Edit and the registration item need exactly
         ' one.
         If DataGridViewWangwang.SelectedRows.Count > 0 Then
