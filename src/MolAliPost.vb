@@ -7,10 +7,7 @@ Module MolAliPost
     ' 变量定义区********************************************************************************
     Public sLogUserName As String
     Public sAliWangWangPath As String
-    ''' <summary>
-    ''' Although named with an i prefix, this is a Boolean flag.
-    ''' </summary>
-    Public iLoginAliIm As Boolean ' 是否登录在线交流工具
+    Public isLoginAliIm As Boolean ' 是否登录在线交流工具
     Public dtWwAuto As Date ' 上次自动更新时间
     Public iTimerInterval As Integer ' 定时器间隔
     ''' <summary>

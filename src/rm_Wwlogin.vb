@@ -1,5 +1,5 @@
 ''' <summary>
-''' Logs the account sLogUserName in through the chat client in sAliWangWangPath. iLoginAliIm turns
+''' Logs the account sLogUserName in through the chat client in sAliWangWangPath. isLoginAliIm turns
 ''' True once the client has taken the login, which rm_wwsend waits for before it opens
 ''' rm_Wwsending.
 ''' </summary>
@@ -23,10 +23,10 @@ Public Class rm_Wwlogin
 
     Private Sub rm_Wwlogin_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Try
-            iLoginAliIm = (AliIm("aliim:login?uid=" & Uri.EscapeDataString(sLogUserName)) = 0)
-            LabelState.Text = IIf(iLoginAliIm, "已登录", "登录失败")
+            isLoginAliIm = (AliIm("aliim:login?uid=" & Uri.EscapeDataString(sLogUserName)) = 0)
+            LabelState.Text = IIf(isLoginAliIm, "已登录", "登录失败")
         Catch ex As Exception
-            iLoginAliIm = False
+            isLoginAliIm = False
             LabelState.Text = "无法启动阿里旺旺：" & ex.Message
         End Try
     End Sub

@@ -100,7 +100,7 @@ Public Class rm_wwsend
         Me.Top = 0
         ' The login flag is cleared before the timers start, so that sTimer cannot open the
         ' sending form for a login that happened earlier.
-        iLoginAliIm = False
+        isLoginAliIm = False
         sTimer.Enabled = True
         iTimer.Enabled = True
 
@@ -161,9 +161,9 @@ Public Class rm_wwsend
 
 
     Private Sub sTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sTimer.Tick
-        ' Polls until the login form sets iLoginAliIm; then it shows the sending form once and
+        ' Polls until the login form sets isLoginAliIm; then it shows the sending form once and
         ' stops itself.
-        If iLoginAliIm Then
+        If isLoginAliIm Then
             My.Forms.rm_Wwsending.Show()
             sTimer.Enabled = False
         End If

@@ -81,6 +81,6 @@ Public Class SendTests
         Forms.rm_wwsend.startToolStripButton.PerformClick()
         Check(WaitFor(Function() Forms.rm_Wwlogin.LabelState.Text.StartsWith("无法启动"), 10), "says the client can't be started")
         Pump(1500)
-        Check(Not iLoginAliIm AndAlso Not Application.OpenForms.OfType(Of rm_Wwsending).Any(), "no sending")
+        Check(Not isLoginAliIm AndAlso Not Application.OpenForms.OfType(Of rm_Wwsending).Any(), "no sending")
     End Sub
 End Class
