@@ -23,7 +23,7 @@ Public Class rm_Exall
 
     Private Sub ExallDatabase()
 
-        Dim lConnection As New clsAliPost
+        Dim als As New clsAliPost
 
         ' With isSelect set, the rows selected in rm_Find's company grid are copied; otherwise
         ' every record matching sWhere is read and copied, highest CompanyId first.
@@ -36,24 +36,24 @@ Public Class rm_Exall
                 ProgressBar1.Maximum = rm_Find.DataGridViewCompany.SelectedRows.Count
                 ProgressBar1.Minimum = 0
 
-                Dim xDataGridView As New DataGridViewRow
+                Dim xDataGridViewRow As New DataGridViewRow
 
-                For Each xDataGridView In rm_Find.DataGridViewCompany.SelectedRows
+                For Each xDataGridViewRow In rm_Find.DataGridViewCompany.SelectedRows
 
 
                     ' A row is skipped when IsHave finds its name, cell 1; quotes are doubled for
                     ' the literal, and the progress step still runs.
-                    If Not mls.IsHave("SELECT tbCompany.CompanyName FROM tbCompany WHERE (((tbCompany.CompanyName)='" & Convert.ToString(xDataGridView.Cells(1).Value).Replace("'", "''") & "'))") Then
+                    If Not mls.IsHave("SELECT tbCompany.CompanyName FROM tbCompany WHERE (((tbCompany.CompanyName)='" & Convert.ToString(xDataGridViewRow.Cells(1).Value).Replace("'", "''") & "'))") Then
 
                         ' The Jet IN clause writes into data.mdb in the startup folder, copying
                         ' the row whose CompanyId is cell 0 under a fresh id from GetCompanyId.
-                        lConnection.LocalUpdate("INSERT INTO tbCompany ( CompanyId, CompanyName, CompanyCheck, CompanyTrust, CompanyManPattern, CompanyMainBiz, CompanyYear, CompanyMoney, CompanyTrustId, CompanyLinkman, CompanyTel, CompanyMob, CompanyFax, CompanySex, CompanyPost, CompanyProvince, CompanyCity, CompanyAdd ) IN '" & Application.StartupPath & "\data.mdb' SELECT  " & GetCompanyId() & " AS mCompanyId, tbCompany.CompanyName, tbCompany.CompanyCheck, tbCompany.CompanyTrust, tbCompany.CompanyManPattern, tbCompany.CompanyMainBiz, tbCompany.CompanyYear, tbCompany.CompanyMoney, tbCompany.CompanyTrustId, tbCompany.CompanyLinkman, tbCompany.CompanyTel, tbCompany.CompanyMob, tbCompany.CompanyFax, tbCompany.CompanySex, tbCompany.CompanyPost, tbCompany.CompanyProvince, tbCompany.CompanyCity, tbCompany.CompanyAdd FROM tbCompany WHERE (((tbCompany.CompanyId)=" & xDataGridView.Cells(0).Value & "))")
+                        als.LocalUpdate("INSERT INTO tbCompany ( CompanyId, CompanyName, CompanyCheck, CompanyTrust, CompanyManPattern, CompanyMainBiz, CompanyYear, CompanyMoney, CompanyTrustId, CompanyLinkman, CompanyTel, CompanyMob, CompanyFax, CompanySex, CompanyPost, CompanyProvince, CompanyCity, CompanyAdd ) IN '" & Application.StartupPath & "\data.mdb' SELECT  " & GetCompanyId() & " AS mCompanyId, tbCompany.CompanyName, tbCompany.CompanyCheck, tbCompany.CompanyTrust, tbCompany.CompanyManPattern, tbCompany.CompanyMainBiz, tbCompany.CompanyYear, tbCompany.CompanyMoney, tbCompany.CompanyTrustId, tbCompany.CompanyLinkman, tbCompany.CompanyTel, tbCompany.CompanyMob, tbCompany.CompanyFax, tbCompany.CompanySex, tbCompany.CompanyPost, tbCompany.CompanyProvince, tbCompany.CompanyCity, tbCompany.CompanyAdd FROM tbCompany WHERE (((tbCompany.CompanyId)=" & xDataGridViewRow.Cells(0).Value & "))")
 
                     End If ' Not mls.IsHave
 
                     ProgressBar1.PerformStep()
 
-                Next xDataGridView
+                Next xDataGridViewRow
 
             End If  ' rm_Find.DataGridViewCompany.SelectedRows.Count > 0
 
@@ -65,7 +65,7 @@ Public Class rm_Exall
 
             xSQL = "SELECT tbCompany.CompanyId, tbCompany.CompanyName FROM tbCompany " & sWhere & "  ORDER BY tbCompany.CompanyId DESC"
 
-            xDataSet = lConnection.LocalDataSet(xSQL, "tb")
+            xDataSet = als.LocalDataSet(xSQL, "tb")
 
             If xDataSet.Tables("tb").Rows.Count > 0 Then
 
@@ -81,7 +81,7 @@ Public Class rm_Exall
 
                     If Not mls.IsHave("SELECT tbCompany.CompanyName FROM tbCompany WHERE (((tbCompany.CompanyName)='" & xDataSet.Tables("tb").Rows(ix).Item(1).ToString.Replace("'", "''") & "'))") Then
 
-                        lConnection.LocalUpdate("INSERT INTO tbCompany ( CompanyId, CompanyName, CompanyCheck, CompanyTrust, CompanyManPattern, CompanyMainBiz, CompanyYear, CompanyMoney, CompanyTrustId, CompanyLinkman, CompanyTel, CompanyMob, CompanyFax, CompanySex, CompanyPost, CompanyProvince, CompanyCity, CompanyAdd ) IN '" & Application.StartupPath & "\data.mdb' SELECT  " & GetCompanyId() & " AS mCompanyId, tbCompany.CompanyName, tbCompany.CompanyCheck, tbCompany.CompanyTrust, tbCompany.CompanyManPattern, tbCompany.CompanyMainBiz, tbCompany.CompanyYear, tbCompany.CompanyMoney, tbCompany.CompanyTrustId, tbCompany.CompanyLinkman, tbCompany.CompanyTel, tbCompany.CompanyMob, tbCompany.CompanyFax, tbCompany.CompanySex, tbCompany.CompanyPost, tbCompany.CompanyProvince, tbCompany.CompanyCity, tbCompany.CompanyAdd FROM tbCompany WHERE (((tbCompany.CompanyId)=" & xDataSet.Tables("tb").Rows(ix).Item(0) & "))")
+                        als.LocalUpdate("INSERT INTO tbCompany ( CompanyId, CompanyName, CompanyCheck, CompanyTrust, CompanyManPattern, CompanyMainBiz, CompanyYear, CompanyMoney, CompanyTrustId, CompanyLinkman, CompanyTel, CompanyMob, CompanyFax, CompanySex, CompanyPost, CompanyProvince, CompanyCity, CompanyAdd ) IN '" & Application.StartupPath & "\data.mdb' SELECT  " & GetCompanyId() & " AS mCompanyId, tbCompany.CompanyName, tbCompany.CompanyCheck, tbCompany.CompanyTrust, tbCompany.CompanyManPattern, tbCompany.CompanyMainBiz, tbCompany.CompanyYear, tbCompany.CompanyMoney, tbCompany.CompanyTrustId, tbCompany.CompanyLinkman, tbCompany.CompanyTel, tbCompany.CompanyMob, tbCompany.CompanyFax, tbCompany.CompanySex, tbCompany.CompanyPost, tbCompany.CompanyProvince, tbCompany.CompanyCity, tbCompany.CompanyAdd FROM tbCompany WHERE (((tbCompany.CompanyId)=" & xDataSet.Tables("tb").Rows(ix).Item(0) & "))")
 
                     End If '   Not mls.IsHave
 
