@@ -34,7 +34,7 @@ Public Class clsAliPost
    End Function
 
    Public Sub DataGridViewBind(ByVal MySql As String, ByVal GridViewName As DataGridView)
-      Dim ds As New DataSet
+      Dim ds As DataSet
       ds = LocalDataSet(MySql, "tb")
       ' With no rows, the grid is hidden rather than cleared, so its earlier data source stays in
       ' place.
@@ -69,7 +69,7 @@ Public Class clsAliPost
    End Function
 
    Public Sub ComboBoxBind(ByVal MySql As String, ByVal DropDownListName As ComboBox)
-      Dim ds As New DataSet
+      Dim ds As DataSet
       ds = LocalDataSet(MySql, "tb")
       If ds.Tables("tb").Rows.Count > 0 Then
          DropDownListName.DataSource = ds.Tables("tb").DefaultView

@@ -36,7 +36,7 @@ Public Class rm_Exall
                 ProgressBar1.Maximum = rm_Find.DataGridViewCompany.SelectedRows.Count
                 ProgressBar1.Minimum = 0
 
-                Dim xDataGridViewRow As New DataGridViewRow
+                Dim xDataGridViewRow As DataGridViewRow
 
                 For Each xDataGridViewRow In rm_Find.DataGridViewCompany.SelectedRows
 
@@ -60,7 +60,7 @@ Public Class rm_Exall
         Else
 
 
-            Dim xDataSet As New DataSet
+            Dim xDataSet As DataSet
             Dim xSQL As String
 
             xSQL = "SELECT tbCompany.CompanyId, tbCompany.CompanyName FROM tbCompany " & sWhere & "  ORDER BY tbCompany.CompanyId DESC"
@@ -106,7 +106,6 @@ Public Class rm_Exall
         Dim xDataSet As DataSet
 
         xSQL = "SELECT TOP 1 tbCompany.CompanyId FROM tbCompany  ORDER BY tbCompany.CompanyId DESC"
-        xDataSet = New DataSet
         xDataSet = mls.LocalDataSet(xSQL, "tb")
 
         If xDataSet.Tables("tb").Rows.Count > 0 Then

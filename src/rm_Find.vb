@@ -191,7 +191,7 @@ Public Class rm_Find
         Dim ts As DialogResult
         ts = MessageBox.Show("数据清除后要重新收集才能恢复,确认要清除吗?", "清除提示", MessageBoxButtons.OKCancel, MessageBoxIcon.Information)
         If ts = DialogResult.OK Then
-            Dim dgr As New DataGridViewRow
+            Dim dgr As DataGridViewRow
             For Each dgr In DataGridViewCompany.SelectedRows
                 als.LocalUpdate("DELETE * FROM tbCompany WHERE (((tbCompany.CompanyId)=" & dgr.Cells(0).Value & "))")
             Next
@@ -321,7 +321,7 @@ Public Class rm_Find
             If isTryb = True Then
                 OpenFileDialogBackup.Filter = "mdb files (*.mdb)|*.mdb"
                 If OpenFileDialogBackup.ShowDialog = DialogResult.OK Then
-                    Dim OleConn As New OleDbConnection
+                    Dim OleConn As OleDbConnection
                     ' The connection opens the chosen backup file itself, so its tbCompany is the
                     ' source. The IN clause writes into tbCompany of alibaba.mdb in the startup
                     ' folder.

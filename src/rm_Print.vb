@@ -11,7 +11,7 @@ Public Class rm_Print
         ' sWhere is inserted verbatim between FROM and ORDER BY, so it must be empty or a full
         ' WHERE clause; rows come out sorted by CompanyId.
         strSQL = "SELECT tbCompany.CompanyId, tbCompany.CompanyName, tbCompany.CompanyCheck, tbCompany.CompanyTrust, tbCompany.CompanyManPattern, tbCompany.CompanyMainBiz, tbCompany.CompanyYear, tbCompany.CompanyMoney, tbCompany.CompanyTrustId, tbCompany.CompanyLinkman, tbCompany.CompanyTel, tbCompany.CompanyMob, tbCompany.CompanyFax, tbCompany.CompanySex, tbCompany.CompanyPost, tbCompany.CompanyProvince, tbCompany.CompanyCity, tbCompany.CompanyAdd FROM tbCompany " & sWhere & "   ORDER BY tbCompany.CompanyId"
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = als.LocalDataSet(strSQL, "tbCompany")
 
         ' Data is bound before the report reaches the viewer, so its first render already holds

@@ -61,7 +61,7 @@ Public Class rm_WwBisc
     ''' the yes/no value.
     ''' </summary>
     Private Sub ControlInit()
-        Dim rdsAliPost As New DataSet
+        Dim rdsAliPost As DataSet
 
         rdsAliPost = mls.LocalDataSet("SELECT tbWwset.WwsetId, tbWwset.WwsetInt, tbWwset.WwsetStr, tbWwset.WwsetBit FROM tbWwset ORDER BY tbWwset.WwsetId", "tbWwset")
         ' The stored values must fall within the spinners' ranges (3–15 and 3–99) and the hour and
@@ -106,7 +106,6 @@ Public Class rm_WwBisc
     ''' dtWwAuto.
     ''' </summary>
     Private Sub ButtonAccept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAccept.Click
-        Dim tTime As Date
         Call mls.LocalUpdate("UPDATE tbWwset SET tbWwset.WwsetInt = " & tNumericUpDown.Value & " WHERE (((tbWwset.WwsetId)=11))")
         Call mls.LocalUpdate("UPDATE tbWwset SET tbWwset.WwsetInt = " & dNumericUpDown.Value & " WHERE (((tbWwset.WwsetId)=12))")
         Call mls.LocalUpdate("UPDATE tbWwset SET tbWwset.WwsetInt = " & hComboBox.SelectedIndex & " WHERE (((tbWwset.WwsetId)=13))")
@@ -127,8 +126,7 @@ Public Class rm_WwBisc
 
         ' Builds today's date with the selected hour and minute. Indexes 8 and 5 give "<today>
         ' 8:5:00", which CDate parses as 08:05 today.
-        tTime = CDate(System.DateTime.Now.Date & " " & hComboBox.SelectedIndex & ":" & mComboBox.SelectedIndex & ":00")
-        dtWwAuto = tTime
+        dtWwAuto = CDate(System.DateTime.Now.Date & " " & hComboBox.SelectedIndex & ":" & mComboBox.SelectedIndex & ":00")
         Me.Close()
     End Sub
 

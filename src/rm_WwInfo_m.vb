@@ -18,7 +18,6 @@ Public Class rm_WwInfo_m
                 & " FROM tbWwInfo" _
                 & " WHERE (((tbWwInfo.WwInfoId)=" & iWwInfoId & "))"
 
-            ds = New DataSet
             ds = mls.LocalDataSet(sSql, "tb")
             ' If no row matches the id, the boxes stay empty, and a later save still targets that
             ' id.
@@ -66,7 +65,6 @@ Public Class rm_WwInfo_m
         Dim WwInfoId As Integer = 101
         sSql = "SELECT TOP 1 tbWwInfo.WwInfoId FROM tbWwInfo " _
             & " ORDER BY tbWwInfo.WwInfoId DESC"
-        ds = New DataSet
         ds = mls.LocalDataSet(sSql, "tb")
         If ds.Tables("tb").Rows.Count > 0 Then
             ' For example, a highest stored id of 140 gives 141.

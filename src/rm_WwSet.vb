@@ -58,7 +58,7 @@ Public Class rm_WwSet
             Me.DataGridViewWangwang.Columns(6).FillWeight = 15
             Me.DataGridViewWangwang.Columns(7).FillWeight = 15
             Me.DataGridViewWangwang.Columns(8).FillWeight = 15
-            Dim TempDs As New DataSet
+            Dim TempDs As DataSet
             ' The aggregate query returns a single row: row count, then the sum of WwInfo, then
             ' the sum of WwInfos, which map to labels 1 to 3.
             TempDs = mls.LocalDataSet("SELECT Count(*) AS Count1, Sum([WwInfo]) AS WwInfo2, Sum([WwInfos]) AS WwInfos3 FROM tbWangwang", "tbWangwang")

@@ -14,7 +14,7 @@ Public Class rm_WwSet_m
         ' boxes checked.
         If isEdit Then
             Dim strSQL As String = "SELECT tbWangwang.WwId, tbWangwang.WwText, tbWangwang.WwInfo, tbWangwang.WwhInfo, tbWangwang.WwhInfos, tbWangwang.WwhIs, tbWangwang.WwhIs_d, tbWangwang.WwIs, tbWangwang.WwInfoId FROM tbWangwang WHERE (tbWangwang.WwId)=" & iWwId
-            Dim ds As New DataSet
+            Dim ds As DataSet
             ds = mls.LocalDataSet(strSQL, "tb")
             ' If no row matches iWwId, the form keeps its defaults, and Accept still runs an
             ' UPDATE against that id.
@@ -84,7 +84,7 @@ Public Class rm_WwSet_m
         ' 101 is the id used for an empty table; otherwise the result is the highest WwId plus one
         ' (230 gives 231).
         Dim nId As Integer = 101
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = mls.LocalDataSet("SELECT TOP 1 tbWangwang.WwId FROM tbWangwang  ORDER BY tbWangwang.WwId DESC", "tb")
         If ds.Tables("tb").Rows.Count > 0 Then
             nId = CInt(ds.Tables("tb").Rows(0).Item(0) + 1)

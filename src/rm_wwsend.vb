@@ -30,7 +30,7 @@ Public Class rm_wwsend
         ToolStripStatusLabelAllCount.BackColor = Color.Red
     End Sub
     Private Sub stWwAuto()
-        Dim ds As DataSet = New DataSet
+        Dim ds As DataSet
         ds = mls.LocalDataSet("SELECT tbWwset.WwsetId, tbWwset.WwsetInt, tbWwset.WwsetStr, tbWwset.WwsetBit " & _
                        "FROM tbWwset " & _
                        "ORDER BY tbWwset.WwsetId", "tbWwset")
@@ -76,7 +76,7 @@ Public Class rm_wwsend
     ''' seconds; row 1's WwsetInt is read into iUserTime.
     ''' </summary>
     Private Sub FormInit()
-        Dim ds As DataSet = New DataSet
+        Dim ds As DataSet
         ds = mls.LocalDataSet("SELECT tbWwset.WwsetId, tbWwset.WwsetInt, tbWwset.WwsetStr, tbWwset.WwsetBit " & _
                        "FROM tbWwset " & _
                        "ORDER BY tbWwset.WwsetId", "tbWwset")
@@ -131,7 +131,7 @@ Public Class rm_wwsend
     End Sub
     Private Function FormValuesInit() As Boolean
         '全局变量
-        Dim ds As DataSet = New DataSet
+        Dim ds As DataSet
         ' Only enabled accounts whose sent count WwInfos is still below their quota WwInfo
         ' qualify. TOP 1 with ORDER BY WwId takes the lowest id first.
         ds = mls.LocalDataSet("SELECT TOP 1 tbWangwang.WwId, tbWangwang.WwText, tbWangwang.WwInfo, tbWangwang.WwInfos, tbWwInfo.WwInfoIs, tbWwInfo.WwInfoV " & _
@@ -176,7 +176,7 @@ Public Class rm_wwsend
     End Sub
     Private Function ToolStripStatusLabelCount() As Integer
         Dim iCount As Integer = 0
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ' Grouping by UserIs and keeping only the True group yields one row or none; when no
         ' contact is flagged, the count stays 0.
         ds = mls.LocalDataSet("SELECT Count(tbCompany.CompanyId) AS CompanyIdCount " & _
@@ -188,7 +188,7 @@ Public Class rm_wwsend
         Return iCount
     End Function
     Private Sub mToolStripStatusLabelCount()
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = mls.LocalDataSet("SELECT tbWangwang.WwInfo, tbWangwang.WwInfos " & _
                        "FROM tbWangwang " & _
                        "WHERE (((tbWangwang.WwText)='" & Replace(sLogUserName, "'", "''") & "'))", "tbWangwang")

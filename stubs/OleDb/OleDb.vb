@@ -14,9 +14,6 @@ Namespace Global.System.Data.OleDb
         ' Whether the file of an IN clause is attached as [in_file].
         Friend Attached As Boolean
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal connectionString As String)
             Dim m As Match = Regex.Match(connectionString, "Data Source=([^;]*)", RegexOptions.IgnoreCase)
             Inner = New SqliteConnection("Data Source=" & m.Groups(1).Value.Trim().Replace("\", "/") & ";Version=3;FailIfMissing=True")
