@@ -30,15 +30,15 @@ Partial Class rm_Find
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.ToolStripButtonView = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButton1 = New System.Windows.Forms.ToolStripSplitButton()
-        Me.D1ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.D2ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.D7ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ExportCurrentToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ExportSelectedToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ReplaceMainToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.D3ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.D4ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ClearCurrentToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ClearSelectedToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripSeparator()
-        Me.D5ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.D6ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BackupToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.RestoreToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripButtonPrint = New System.Windows.Forms.ToolStripButton()
         Me.DataGridViewCompany = New System.Windows.Forms.DataGridView()
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
@@ -114,65 +114,65 @@ Partial Class rm_Find
         '
         'ToolStripButton1
         '
-        Me.ToolStripButton1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.D1ToolStripMenuItem, Me.D2ToolStripMenuItem, Me.D7ToolStripMenuItem, Me.ToolStripMenuItem2, Me.D3ToolStripMenuItem, Me.D4ToolStripMenuItem, Me.ToolStripMenuItem1, Me.D5ToolStripMenuItem, Me.D6ToolStripMenuItem})
+        Me.ToolStripButton1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ExportCurrentToolStripMenuItem, Me.ExportSelectedToolStripMenuItem, Me.ReplaceMainToolStripMenuItem, Me.ToolStripMenuItem2, Me.ClearCurrentToolStripMenuItem, Me.ClearSelectedToolStripMenuItem, Me.ToolStripMenuItem1, Me.BackupToolStripMenuItem, Me.RestoreToolStripMenuItem})
         Me.ToolStripButton1.Image = My.Resources.Resources.ImportXMLHS
         Me.ToolStripButton1.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton1.Name = "ToolStripButton1"
         Me.ToolStripButton1.Size = New System.Drawing.Size(79, 22)
         Me.ToolStripButton1.Text = "数据(&D)"
         '
-        'D1ToolStripMenuItem
+        'ExportCurrentToolStripMenuItem
         '
-        Me.D1ToolStripMenuItem.Name = "D1ToolStripMenuItem"
-        Me.D1ToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
-        Me.D1ToolStripMenuItem.Text = "导出当前记录"
+        Me.ExportCurrentToolStripMenuItem.Name = "ExportCurrentToolStripMenuItem"
+        Me.ExportCurrentToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.ExportCurrentToolStripMenuItem.Text = "导出当前记录"
         '
-        'D2ToolStripMenuItem
+        'ExportSelectedToolStripMenuItem
         '
-        Me.D2ToolStripMenuItem.Name = "D2ToolStripMenuItem"
-        Me.D2ToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
-        Me.D2ToolStripMenuItem.Text = "导出选择记录"
+        Me.ExportSelectedToolStripMenuItem.Name = "ExportSelectedToolStripMenuItem"
+        Me.ExportSelectedToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.ExportSelectedToolStripMenuItem.Text = "导出选择记录"
         '
-        'D7ToolStripMenuItem
+        'ReplaceMainToolStripMenuItem
         '
-        Me.D7ToolStripMenuItem.Name = "D7ToolStripMenuItem"
-        Me.D7ToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
-        Me.D7ToolStripMenuItem.Text = "替换到主界面"
-        Me.D7ToolStripMenuItem.Visible = False
+        Me.ReplaceMainToolStripMenuItem.Name = "ReplaceMainToolStripMenuItem"
+        Me.ReplaceMainToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.ReplaceMainToolStripMenuItem.Text = "替换到主界面"
+        Me.ReplaceMainToolStripMenuItem.Visible = False
         '
         'ToolStripMenuItem2
         '
         Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
         Me.ToolStripMenuItem2.Size = New System.Drawing.Size(149, 6)
         '
-        'D3ToolStripMenuItem
+        'ClearCurrentToolStripMenuItem
         '
-        Me.D3ToolStripMenuItem.Name = "D3ToolStripMenuItem"
-        Me.D3ToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
-        Me.D3ToolStripMenuItem.Text = "清除当前记录"
+        Me.ClearCurrentToolStripMenuItem.Name = "ClearCurrentToolStripMenuItem"
+        Me.ClearCurrentToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.ClearCurrentToolStripMenuItem.Text = "清除当前记录"
         '
-        'D4ToolStripMenuItem
+        'ClearSelectedToolStripMenuItem
         '
-        Me.D4ToolStripMenuItem.Name = "D4ToolStripMenuItem"
-        Me.D4ToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
-        Me.D4ToolStripMenuItem.Text = "清除选择记录"
+        Me.ClearSelectedToolStripMenuItem.Name = "ClearSelectedToolStripMenuItem"
+        Me.ClearSelectedToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.ClearSelectedToolStripMenuItem.Text = "清除选择记录"
         '
         'ToolStripMenuItem1
         '
         Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
         Me.ToolStripMenuItem1.Size = New System.Drawing.Size(149, 6)
         '
-        'D5ToolStripMenuItem
+        'BackupToolStripMenuItem
         '
-        Me.D5ToolStripMenuItem.Name = "D5ToolStripMenuItem"
-        Me.D5ToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
-        Me.D5ToolStripMenuItem.Text = "备份当前记录"
+        Me.BackupToolStripMenuItem.Name = "BackupToolStripMenuItem"
+        Me.BackupToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.BackupToolStripMenuItem.Text = "备份当前记录"
         '
-        'D6ToolStripMenuItem
+        'RestoreToolStripMenuItem
         '
-        Me.D6ToolStripMenuItem.Name = "D6ToolStripMenuItem"
-        Me.D6ToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
-        Me.D6ToolStripMenuItem.Text = "还原备份文件"
+        Me.RestoreToolStripMenuItem.Name = "RestoreToolStripMenuItem"
+        Me.RestoreToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.RestoreToolStripMenuItem.Text = "还原备份文件"
         '
         'ToolStripButtonPrint
         '
@@ -254,14 +254,14 @@ Partial Class rm_Find
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripButtonPrint As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripSplitButton
-    Friend WithEvents D1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents D2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents D3ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents D4ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents D5ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents D6ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportCurrentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportSelectedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClearCurrentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClearSelectedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RestoreToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents D7ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReplaceMainToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents SaveFileDialogBackup As System.Windows.Forms.SaveFileDialog
     Friend WithEvents OpenFileDialogBackup As System.Windows.Forms.OpenFileDialog

@@ -4,8 +4,8 @@ Imports System.Data.OleDb
 ''' <summary>
 ''' Lets the user search, review and manage the company records in tbCompany.
 ''' DataGridViewCompanyBind turns the toolbar keyword and the four drop-down filters into a WHERE
-''' clause, stores that clause in the shared sWhere, and rebinds the grid. The delete-current (D3)
-''' and replace-main (D7) commands reuse sWhere, so they act on whatever set was last bound, not on
+''' clause, stores that clause in the shared sWhere, and rebinds the grid. The clear-current and
+''' replace-main commands reuse sWhere, so they act on whatever set was last bound, not on
 ''' unapplied toolbar edits. Export hands off to rm_Exall through the isSelect flag. Backup and
 ''' restore move whole tables between .mdb files with Jet "INSERT INTO … IN 'file'" statements.
 ''' Every way of closing the form re-shows rm_Main.
@@ -70,7 +70,8 @@ Public Class rm_Find
         If ToolStripComboBoxSex.SelectedIndex > 0 Then
             sw += "AND ((tbCompany.CompanySex)='" + ToolStripComboBoxSex.SelectedItem.ToString + "')"
         End If
-        ' Stored for D3 and D7, which rebuild their DELETE/INSERT from this exact clause.
+        ' Stored for clear-current and replace-main, which rebuild their DELETE/INSERT from this
+        ' exact clause.
         sWhere = sw
         ' The column order here fixes the grid indices used below: 0 is CompanyId and 17 is
         ' CompanyAdd. Reordering or adding fields means renumbering every Columns(n) line.
@@ -173,7 +174,7 @@ Public Class rm_Find
     ''' Deletes every row matching sWhere, i.e. the set shown by the last bind. With an empty
     ''' keyword and no filters, that is every row with a non-null name, province or city.
     ''' </summary>
-    Private Sub D3ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles D3ToolStripMenuItem.Click
+    Private Sub ClearCurrentToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearCurrentToolStripMenuItem.Click
         Dim ts As DialogResult
         ts = MessageBox.Show("数据清除后要重新收集才能恢复,确认要清除吗?", "清除提示", MessageBoxButtons.OKCancel, MessageBoxIcon.Information)
         If ts = DialogResult.OK Then
@@ -187,7 +188,7 @@ Public Class rm_Find
     ''' Issues one DELETE per selected grid row, keyed on the CompanyId in cell 0, then rebinds so
     ''' the removed rows disappear.
     ''' </summary>
-    Private Sub D4ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles D4ToolStripMenuItem.Click
+    Private Sub ClearSelectedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearSelectedToolStripMenuItem.Click
         Dim ts As DialogResult
         ts = MessageBox.Show("数据清除后要重新收集才能恢复,确认要清除吗?", "清除提示", MessageBoxButtons.OKCancel, MessageBoxIcon.Information)
         If ts = DialogResult.OK Then
@@ -209,9 +210,9 @@ Public Class rm_Find
  
     ''' <summary>
     ''' isSelect is set to False before rm_Exall is shown, since rm_Exall runs modally right after.
-    ''' D2 is identical except it sets True. This form then closes, which re-shows rm_Main.
+    ''' Export-selected is identical except it sets True. This form then closes, which re-shows rm_Main.
     ''' </summary>
-    Private Sub D1ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles D1ToolStripMenuItem.Click
+    Private Sub ExportCurrentToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportCurrentToolStripMenuItem.Click
         Dim ts As DialogResult
         ts = MessageBox.Show("确认要将当前显示的企业资料导出到主界面吗?", "导出提示", MessageBoxButtons.OKCancel, MessageBoxIcon.Information)
         If ts = DialogResult.OK Then
@@ -222,7 +223,7 @@ Public Class rm_Find
         End If
     End Sub
 
-    Private Sub D2ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles D2ToolStripMenuItem.Click
+    Private Sub ExportSelectedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportSelectedToolStripMenuItem.Click
         Dim ts As DialogResult
         ts = MessageBox.Show("确认要将当前选择的企业资料导出到主界面吗?", "导出提示", MessageBoxButtons.OKCancel, MessageBoxIcon.Information)
         If ts = DialogResult.OK Then
@@ -236,7 +237,7 @@ Public Class rm_Find
     ''' <summary>
     ''' Hidden by the designer, so users can reach it only if Visible is turned on.
     ''' </summary>
-    Private Sub D7ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles D7ToolStripMenuItem.Click
+    Private Sub ReplaceMainToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReplaceMainToolStripMenuItem.Click
         Dim ts As DialogResult
         ts = MessageBox.Show("确认要将当前的记录覆盖到主界面吗?", "导出提示", MessageBoxButtons.OKCancel, MessageBoxIcon.Information)
         If ts = DialogResult.OK Then
@@ -294,7 +295,7 @@ Public Class rm_Find
     ''' <summary>
     ''' Always backs up the whole table, not the filtered view.
     ''' </summary>
-    Private Sub D5ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles D5ToolStripMenuItem.Click
+    Private Sub BackupToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackupToolStripMenuItem.Click
         SaveFileDialogBackup.Filter = "mdb files (*.mdb)|*.mdb"
         If SaveFileDialogBackup.ShowDialog = DialogResult.OK Then
             ' File.Copy without overwrite throws when the target exists, so any earlier file of
@@ -314,7 +315,7 @@ Public Class rm_Find
     ''' Only runs when isTryb is True; otherwise it shows the trial-version message and nothing is
     ''' deleted.
     ''' </summary>
-    Private Sub D6ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles D6ToolStripMenuItem.Click
+    Private Sub RestoreToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RestoreToolStripMenuItem.Click
         Dim ts As DialogResult
         ts = MessageBox.Show("还原将覆盖现有的记录，建议还原前先备份现有的记录，确认还原吗?", "还原提示", MessageBoxButtons.OKCancel, MessageBoxIcon.Information)
         If ts = DialogResult.OK Then
@@ -360,11 +361,11 @@ Public Class rm_Find
     Private Sub DataGridViewCompany_RowStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridViewCompany.RowStateChanged, DataGridViewCompany.SelectionChanged
         ToolStripStatusLabel2.Text = DataGridViewCompany.SelectedRows.Count
         If DataGridViewCompany.SelectedRows.Count = 0 Then
-            D2ToolStripMenuItem.Enabled = False
-            D4ToolStripMenuItem.Enabled = False
+            ExportSelectedToolStripMenuItem.Enabled = False
+            ClearSelectedToolStripMenuItem.Enabled = False
         Else
-            D2ToolStripMenuItem.Enabled = True
-            D4ToolStripMenuItem.Enabled = True
+            ExportSelectedToolStripMenuItem.Enabled = True
+            ClearSelectedToolStripMenuItem.Enabled = True
         End If
     End Sub
 

@@ -31,7 +31,7 @@ Partial Class rm_WwSet
         Me.ToolStripStatusLabel3 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.DataGridViewWangwang = New System.Windows.Forms.DataGridView()
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.k1ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.WwregToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStrip1.SuspendLayout()
         Me.StatusStrip1.SuspendLayout()
         CType(Me.DataGridViewWangwang, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -120,16 +120,16 @@ Partial Class rm_WwSet
         '
         'ContextMenuStrip1
         '
-        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.k1ToolStripMenuItem})
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.WwregToolStripMenuItem})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
         Me.ContextMenuStrip1.Size = New System.Drawing.Size(153, 48)
         '
-        'k1ToolStripMenuItem
+        'WwregToolStripMenuItem
         '
-        Me.k1ToolStripMenuItem.Name = "k1ToolStripMenuItem"
-        Me.k1ToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
-        Me.k1ToolStripMenuItem.Text = "注册旺旺帐号"
-        Me.k1ToolStripMenuItem.Visible = False
+        Me.WwregToolStripMenuItem.Name = "WwregToolStripMenuItem"
+        Me.WwregToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.WwregToolStripMenuItem.Text = "注册旺旺帐号"
+        Me.WwregToolStripMenuItem.Visible = False
         '
         'rm_WwSet
         '
@@ -166,6 +166,6 @@ Partial Class rm_WwSet
     Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents k1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WwregToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
 End Class

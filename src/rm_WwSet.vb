@@ -143,15 +143,15 @@ Public Class rm_WwSet
         End If
         If DataGridViewWangwang.SelectedRows.Count = 1 Then
             ToolStripButtonEdit.Enabled = True
-            k1ToolStripMenuItem.Enabled = True
+            WwregToolStripMenuItem.Enabled = True
         Else
-            k1ToolStripMenuItem.Enabled = False
+            WwregToolStripMenuItem.Enabled = False
             ToolStripButtonEdit.Enabled = False
         End If
     End Sub
 
 
-    Private Sub k1ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles k1ToolStripMenuItem.Click
+    Private Sub WwregToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WwregToolStripMenuItem.Click
         Dim HtmStr As String
         ' The template is read from the working directory in the system default code page, and
         ' every case-sensitive "@WwUser" is replaced with the account name. For account "abc", the

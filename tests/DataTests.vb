@@ -32,15 +32,15 @@ Public Class DataTests
         Check(Find("", pattern:=2).DataGridViewCompany.Rows(0).Cells(0).Value = 2, "经销批发")
         Check(Find("浙江", sex:=2).ToolStripStatusLabel1.Text = "1", "浙江 and 女士")
         SelectRow(Forms.rm_Find.DataGridViewCompany, 0, "3")
-        Check(Forms.rm_Find.ToolStripStatusLabel2.Text = "1" AndAlso Forms.rm_Find.D2ToolStripMenuItem.Enabled, "selected count")
+        Check(Forms.rm_Find.ToolStripStatusLabel2.Text = "1" AndAlso Forms.rm_Find.ExportSelectedToolStripMenuItem.Enabled, "selected count")
     End Sub
 
     Public Sub ExportCurrentSkipsNamesAlreadyThere()
         SeedCompanies()
-        Find("浙江").D1ToolStripMenuItem.PerformClick()
+        Find("浙江").ExportCurrentToolStripMenuItem.PerformClick()
         Check(Names("SELECT CompanyName FROM tbCompany ORDER BY CompanyId") = "宁波五金厂,杭州丝绸有限公司", "highest id first, from 1000000")
         Check(Names("SELECT Min(CompanyId) FROM tbCompany") = "1000000", "ids from 1000000")
-        Find("").D1ToolStripMenuItem.PerformClick()
+        Find("").ExportCurrentToolStripMenuItem.PerformClick()
         Check(Names("SELECT CompanyName FROM tbCompany ORDER BY CompanyId") = "宁波五金厂,杭州丝绸有限公司,O'Neil Trading", "no duplicate names, max+1")
         Check(Forms.rm_Main.Visible, "rm_Main shown again")
     End Sub
@@ -50,7 +50,7 @@ Public Class DataTests
         For i As Integer = 1 To 2
             Dim form As rm_Find = Find("")
             SelectRow(form.DataGridViewCompany, 0, "2")
-            form.D2ToolStripMenuItem.PerformClick()
+            form.ExportSelectedToolStripMenuItem.PerformClick()
         Next
         Check(Names("SELECT CompanyName, CompanyTrustId, CompanyId FROM tbCompany") = "O'Neil Trading/oneil/1000000", "one copy of the selected row")
     End Sub
@@ -59,23 +59,23 @@ Public Class DataTests
         SeedCompanies()
         Exec("INSERT INTO tbCompany (CompanyId, CompanyName) VALUES (1000000, 'Old')")
         Dim form As rm_Find = Find("浙江")
-        form.D7ToolStripMenuItem.Available = True
-        form.D7ToolStripMenuItem.PerformClick()
+        form.ReplaceMainToolStripMenuItem.Available = True
+        form.ReplaceMainToolStripMenuItem.PerformClick()
         Check(Names("SELECT CompanyId FROM tbCompany ORDER BY CompanyId") = "1,3", "only the current set")
     End Sub
 
     Public Sub DeleteCurrentAndSelected()
         SeedCompanies()
         Answer = DialogResult.Cancel
-        Find("浙江").D3ToolStripMenuItem.PerformClick()
+        Find("浙江").ClearCurrentToolStripMenuItem.PerformClick()
         Check(Names("SELECT Count(*) FROM tbCompany", True) = "3", "cancel deletes nothing")
         Answer = DialogResult.OK
-        Forms.rm_Find.D3ToolStripMenuItem.PerformClick()
+        Forms.rm_Find.ClearCurrentToolStripMenuItem.PerformClick()
         Check(Names("SELECT CompanyId FROM tbCompany", True) = "2", "the current set deleted")
         Exec("INSERT INTO tbCompany (CompanyId, CompanyName) VALUES (4, 'Four')", True)
         Dim form As rm_Find = Find("")
         SelectRow(form.DataGridViewCompany, 0, "4")
-        form.D4ToolStripMenuItem.PerformClick()
+        form.ClearSelectedToolStripMenuItem.PerformClick()
         Check(Names("SELECT CompanyId FROM tbCompany", True) = "2", "the selected row deleted, left " & Names("SELECT CompanyId FROM tbCompany", True))
         Check(form.DataGridViewCompany.Rows.Count = 1, "the grid bound again")
     End Sub
@@ -89,7 +89,7 @@ Public Class DataTests
                                  Pump(1000)
                                  CType(f.AcceptButton, Button).PerformClick()
                              End Sub)
-        form.D5ToolStripMenuItem.PerformClick()
+        form.BackupToolStripMenuItem.PerformClick()
         Check(Sqlite(file, "SELECT Count(*) FROM tbCompany") = "3", "every row in the backup")
         Check(Messages.Last().Contains(file), "says where")
         IO.File.Delete(file)
@@ -98,7 +98,7 @@ Public Class DataTests
     Public Sub RestoreRefusedWhileUnregistered()
         SeedCompanies()
         isTryb = New mlsAliPost().IsTry()
-        Find("").D6ToolStripMenuItem.PerformClick()
+        Find("").RestoreToolStripMenuItem.PerformClick()
         Check(Messages.Last() = "试用版没有备份文件还原功能", "trial message")
         Check(Names("SELECT Count(*) FROM tbCompany", True) = "3", "nothing changed")
     End Sub
@@ -149,8 +149,8 @@ Public Class DataTests
                                page = IO.File.ReadAllText(Path.Combine(Application.StartupPath, "shop001.htm"))
                                f.Close()
                            End Sub)
-        form.k1ToolStripMenuItem.Available = True
-        form.k1ToolStripMenuItem.PerformClick()
+        form.WwregToolStripMenuItem.Available = True
+        form.WwregToolStripMenuItem.PerformClick()
         Check(page.Contains("shop001") AndAlso Not page.Contains("@WwUser"), "the page names the account")
         Check(Not IO.File.Exists(Path.Combine(Application.StartupPath, "shop001.htm")), "deleted on close")
     End Sub
