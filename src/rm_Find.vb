@@ -210,7 +210,8 @@ Public Class rm_Find
  
     ''' <summary>
     ''' isSelect is set to False before rm_Exall is shown, since rm_Exall runs modally right after.
-    ''' Export-selected is identical except it sets True. This form then closes, which re-shows rm_Main.
+    ''' Export-selected is identical except it sets True. This form then closes, which re-shows
+    ''' rm_Main.
     ''' </summary>
     Private Sub ExportCurrentToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportCurrentToolStripMenuItem.Click
         Dim ts As DialogResult
